@@ -55,12 +55,12 @@ Public Class ECGClass
     Public up As Single
     Public mode As Pulsemode = Pulsemode.None
     Public isautucalc As Boolean
-    Public status As String = ""
+    Public status As String
     ''' <summary>
     ''' The number of samples in one pass; waveh(0) … waveh(cycle) can be read.
     ''' </summary>
     Public cycle As Integer
-    Public waveh() As Single = {0}
+    Public waveh() As Single
 
     Dim samples As New List(Of Single)
     ''' <summary>
@@ -144,11 +144,12 @@ Public Class ECGClass
     End Sub
 
     ''' <summary>
-    ''' A sharp spike, straight up to h at its middle sample and back; h is negative for Q and S.
+    ''' A sharp spike, straight up to h at its middle sample and back to 0; h is negative for Q and
+    ''' S.
     ''' </summary>
     Public Sub MakeQRSWave(ByVal w As Single, ByVal h As Single)
         Append(w, Function(i, n)
-                      Dim peak As Integer = (n + 1) \ 2
+                      Dim peak As Integer = n \ 2
                       If i <= peak Then Return CSng(h * i / peak)
                       Return CSng(h * (n - i) / (n - peak))
                   End Function)
@@ -180,7 +181,8 @@ Public Class ECGClass
     End Sub
 
     ''' <summary>
-    ''' Closes the buffer: both ends are at baseline, since every span ends at 0.
+    ''' Closes the buffer: both ends are at baseline, since InitialWave starts it at 0 and every
+    ''' span ends at 0.
     ''' </summary>
     Public Sub TermWave()
         waveh = samples.ToArray()

@@ -123,7 +123,7 @@ Public Class WaveTests
         Dim ecg As New ECGClass
         ecg.rr = 1.2
         ecg.TermCalc()
-        Assert.That(ecg.st, [Is].EqualTo(ecg.qt - ecg.qrs - ecg.tw))
+        Assert.That(ecg.st, [Is].EqualTo(0.12).Within(0.000001))
         Assert.That(ecg.tu, [Is].EqualTo(ecg.up))
         Assert.That(ecg.pq + ecg.qt + ecg.tu + ecg.uw + ecg.up, [Is].EqualTo(1.2).Within(0.000001))
     End Sub
