@@ -21,14 +21,14 @@ Public Class VectorForm
     Dim lastvalue() As Single = {0, 0, 0}
     ''' <summary>
     ''' The screen angles of the limb leads I, II and III on the hexaxial chart, clockwise from the
-    ''' right.
+    ''' right: 0°, 60° and 120° in radians.
     ''' </summary>
-    Shared ReadOnly leadangle() As Integer = {0, 60, 120}
+    Shared ReadOnly leadangle() As Double = {0, Math.PI / 3, 2 * Math.PI / 3}
     Shared ReadOnly leadname() As String = {"I", "II", "III"}
 
     ''' <summary>
-    ''' The centre of the square VectorBox, where the vector starts. It is read off the box, which
-    ''' the form scales with its font.
+    ''' The centre of the square VectorBox, where the vector starts. It is read off the box, so the
+    ''' drawing follows the box's size.
     ''' </summary>
     Private ReadOnly Property Center() As Single
         Get
@@ -40,8 +40,7 @@ Public Class VectorForm
     ''' The projection of the vector on the axis of lead i: x·cos φ + y·sin φ. So II = I + III.
     ''' </summary>
     Public Function LeadValue(ByVal i As Integer) As Single
-        Dim phi As Double = leadangle(i) * Math.PI / 180
-        Return CSng(vx * Math.Cos(phi) + vy * Math.Sin(phi))
+        Return CSng(vx * Math.Cos(leadangle(i)) + vy * Math.Sin(leadangle(i)))
     End Function
 
     ''' <summary>
@@ -66,17 +65,17 @@ Public Class VectorForm
     ''' vector over them.
     ''' </summary>
     Private Sub VectorBox_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles VectorBox.Paint
+        Dim c As Single = Center
         Dim i As Integer
         For i = 0 To 2
-            Dim phi As Double = leadangle(i) * Math.PI / 180
-            Dim dx As Single = CSng(Math.Cos(phi) * (Center - 16))
-            Dim dy As Single = CSng(Math.Sin(phi) * (Center - 16))
-            e.Graphics.DrawLine(Pens.Gray, Center - dx, Center - dy, Center + dx, Center + dy)
-            e.Graphics.DrawString(leadname(i), Me.Font, Brushes.White, Center + dx, Center + dy)
+            Dim dx As Single = CSng(Math.Cos(leadangle(i)) * (c - 16))
+            Dim dy As Single = CSng(Math.Sin(leadangle(i)) * (c - 16))
+            e.Graphics.DrawLine(Pens.Gray, c - dx, c - dy, c + dx, c + dy)
+            e.Graphics.DrawString(leadname(i), Me.Font, Brushes.White, c + dx, c + dy)
         Next
         Dim arrow As New Pen(Color.Red, 3)
         arrow.EndCap = Drawing2D.LineCap.ArrowAnchor
-        e.Graphics.DrawLine(arrow, Center, Center, Center + vx, Center + vy)
+        e.Graphics.DrawLine(arrow, c, c, c + vx, c + vy)
         arrow.Dispose()
     End Sub
 
