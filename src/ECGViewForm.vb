@@ -278,6 +278,7 @@ Public Class ECGViewForm
             g.DrawLine(Pens.LightGreen, nposition - 1, -ecg.waveh(ecgposition - 1) / ECGClass.pxmv + 80, nposition, -ecg.waveh(ecgposition) / ECGClass.pxmv + 80)
             nposition = nposition + 1
         Next
+        g.Dispose()
         ' The status is re-evaluated on every tick, not only when parameters change.
         ecg.Diagnosis()
         StatusText.Text = ecg.status

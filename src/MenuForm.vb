@@ -32,6 +32,7 @@ Public Class MenuForm
         ' ShowDialog blocks the menu until this window closes; each click makes a new one.
         Dim ev As New ECGViewForm()
         ev.ShowDialog()
+        ev.Dispose()
 
     End Sub
 
@@ -65,10 +66,12 @@ Public Class MenuForm
     Private Sub AboutButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutButton.Click
         Dim ab As New AboutForm()
         ab.ShowDialog()
+        ab.Dispose()
     End Sub
 
     Private Sub VectorButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VectorButton.Click
         Dim vf As New VectorForm()
         vf.ShowDialog()
+        vf.Dispose()
     End Sub
 End Class

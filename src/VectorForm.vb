@@ -106,5 +106,6 @@ Public Class VectorForm
             lastvalue(i) = value
         Next
         nposition = nposition + 1
+        g.Dispose()
     End Sub
 End Class
