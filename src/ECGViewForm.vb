@@ -26,7 +26,7 @@ Public Class ECGViewForm
     Private Sub FileExitMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileExitMenuItem.Click
         Me.Close()
     End Sub
-    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ECGViewForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The editor stays hidden until a value label is clicked. It is placed in GroupBox1 so it
         ' is disabled together with the labels in arrhythmia modes.
         valuecontrol = New NumericUpDown
@@ -178,7 +178,7 @@ Public Class ECGViewForm
     ''' Clicking the form closes the editor without calling ValueToProp, so the pending edit is
     ''' discarded.
     ''' </summary>
-    Private Sub MainForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Click
+    Private Sub ECGViewForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Click
         valuecontrol.Visible = False
         If Not oldobj Is Nothing Then
             oldobj.Visible = True

@@ -18,7 +18,7 @@ Public Class MenuForm
         System.Windows.Forms.Application.Run(New MenuForm)
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
+    Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
         ' This is the form given to Application.Run, so closing it ends the program.
         Me.Close()
     End Sub
