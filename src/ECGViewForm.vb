@@ -274,8 +274,8 @@ Public Class ECGViewForm
             ' ahead of the new trace.
             g.FillRectangle(Brushes.Black, nposition, 0, 1, 160)
             ' Screen y grows downward, so heights are negated. Dividing by ECGClass.pxmv turns
-            ' them into pixels, and + 80 centres 0 mV in the 160 px box.
-            g.DrawLine(Pens.LightGreen, nposition - 1, -ecg.waveh(ecgposition - 1) / ECGClass.pxmv + 80, nposition, -ecg.waveh(ecgposition) / ECGClass.pxmv + 80)
+            ' them into pixels, and + gheight centres 0 mV in the 160 px box.
+            g.DrawLine(Pens.LightGreen, nposition - 1, -ecg.waveh(ecgposition - 1) / ECGClass.pxmv + gheight, nposition, -ecg.waveh(ecgposition) / ECGClass.pxmv + gheight)
             nposition = nposition + 1
         Next
         g.Dispose()
