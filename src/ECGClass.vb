@@ -54,7 +54,7 @@ Public Class ECGClass
     Public tu As Single
     Public up As Single
     Public mode As Pulsemode = Pulsemode.None
-    Public isautucalc As Boolean
+    Public isautocalc As Boolean
     Public status As String
     ''' <summary>
     ''' The number of samples in one pass; waveh(0) … waveh(cycle) can be read.

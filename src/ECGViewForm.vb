@@ -285,7 +285,7 @@ Public Class ECGViewForm
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ecg.isautucalc = sender.Checked
+        ecg.isautocalc = sender.Checked
     End Sub
 
     Private Sub PlayButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlayButton.Click
